@@ -28,7 +28,7 @@ Public Class Form1
                 While UpdateForm.Visible
                     Application.DoEvents()
                 End While
-                key.SetValue("FirstRun", True, RegistryValueKind.String)
+                key.SetValue("FirstRun", "True", RegistryValueKind.String)
             End If
             key = Nothing
 
@@ -238,6 +238,26 @@ Public Class Form1
 
     Private Sub ByCountryToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ByCountryToolStripMenuItem1.Click
         DisplayChannels("country", "radio")
+    End Sub
+
+    ''' <summary>
+    ''' Fills the tree from the channel list that Update saved: the channels of one media type
+    ''' ("tv" or "radio"), grouped by the attribute sortby names, each tagged with its URL.
+    ''' </summary>
+    Public Sub DisplayChannels(ByVal sortby As String, ByVal media As String)
+        TreeView1.Nodes.Clear()
+        Try
+            Dim channels = From c In XDocument.Load(IO.Path.Combine(Application.StartupPath, "channels.xml")).Root.Elements("channel") _
+                           Where c.@type = media Order By c.Attribute(sortby).Value, c.@name
+            For Each c In channels
+                Dim group As String = c.Attribute(sortby).Value
+                If Not TreeView1.Nodes.ContainsKey(group) Then TreeView1.Nodes.Add(group, group)
+                TreeView1.Nodes(group).Nodes.Add(c.@name).Tag = c.@url
+            Next
+        Catch ex As Exception
+            TreeView1.Nodes.Clear()
+            MsgBox(String.Format("You must run Update to download the channel list{0}before you can view the channels", vbCrLf), , appname)
+        End Try
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
