@@ -3,7 +3,7 @@ Public Class Form1
     Public trial As Boolean = True
     Public curver As String = ""
     Dim ti As Boolean = True
-    Public wsite As String = "tvchannels.example"
+    Public wsite As String = If(ConfigurationManager.AppSettings("wsite"), "tvchannels.example")
     Public rebrandsite = wsite
     Public appname As String = "SOLVENO"
     Public sn As String = "SERIAL_NUMBER_PLACEHOLDER"

@@ -1,0 +1,1 @@
+<html><body><p>Stub site: banners</p></body></html>

@@ -1,0 +1,1 @@
+<html><body><p>Stub site: live sports</p></body></html>

@@ -1,0 +1,1 @@
+<html><body><p>Stub site: tvpc url</p></body></html>

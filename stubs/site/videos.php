@@ -1,0 +1,1 @@
+<html><body><p>Stub site: videos</p></body></html>
