@@ -6,7 +6,6 @@ Imports System.Reflection
 ''' Test helper. Runs a test's steps on a new thread, where the program's default forms
 ''' (My.Forms) start fresh, and answers every modal dialog that opens there: it notes the
 ''' dialog's text in Shown, types Answer into an input box and presses the default button.
-''' The registry is kept in a folder of the tests' own.
 ''' </summary>
 Friend Module Ui
     Friend ReadOnly Shown As New List(Of String)
@@ -17,10 +16,6 @@ Friend Module Ui
         "<channel name=""C Info"" country=""France"" category=""News"" type=""tv"" url=""http://c.test/info""/>" &
         "<channel name=""D Hits"" country=""UK"" category=""Music"" type=""radio"" url=""http://d.test/hits""/></channels>"
     Friend ReadOnly ChannelList As String = IO.Path.Combine(Application.StartupPath, "channels.xml")
-
-    Sub New()
-        Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", IO.Path.Combine(IO.Path.GetTempPath(), "solveno-tests-registry-" & Process.GetCurrentProcess().Id))
-    End Sub
 
     Friend ReadOnly Property Forms() As solveno.My.MyProject.MyForms
         Get
