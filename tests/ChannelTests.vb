@@ -54,6 +54,7 @@ Public Class ChannelTests
                 Dim main As solveno.Form1 = Ui.Forms.Form1
                 main.rebrandsite = "http://site.test"
                 main.Timer1.Interval = 500
+                ' Mono's TreeView raises AfterSelect only once its handle exists.
                 Dim handle As IntPtr = main.TreeView1.Handle
                 main.DisplayChannels("country", "tv")
                 Dim during As String = Nothing
@@ -76,6 +77,7 @@ Public Class ChannelTests
                 IO.File.WriteAllText(Ui.ChannelList, Ui.Channels)
                 Dim main As solveno.Form1 = Ui.Forms.Form1
                 main.Timer1.Interval = 100
+                ' Mono's TreeView raises AfterSelect only once its handle exists.
                 Dim handle As IntPtr = main.TreeView1.Handle
                 main.ViewTheFavesToolStripMenuItem.PerformClick()
                 main.AddSelectedTrackToFavesToolStripMenuItem.PerformClick()
