@@ -30,6 +30,7 @@ Public Class Form1
                 End While
                 key.SetValue("FirstRun", "True", RegistryValueKind.String)
             End If
+            key.Close()
             key = Nothing
 
             WebBrowser1.ScriptErrorsSuppressed = True
@@ -66,6 +67,7 @@ Public Class Form1
                     End If
                 End If
             End If
+            key2.Close()
             key2 = Nothing
         Catch ex As Exception
             ' The error is only reported. DisplayChannels still runs below, so the channel tree
@@ -125,7 +127,8 @@ Public Class Form1
             While ti = False
                 Application.DoEvents()
             End While
-            AxWindowsMediaPlayer1.URL = channelpt
+            ' A channel picked during the wait has already replaced the splash; it is not overwritten.
+            If AxWindowsMediaPlayer1.URL = rebrandsite & "/online/connect.gif" Then AxWindowsMediaPlayer1.URL = channelpt
         End If
 
 
@@ -150,6 +153,7 @@ Public Class Form1
                     TreeView1.Refresh()
                     showfaves()
                 End If
+                key1.Close()
             End If
         Catch ex As Exception
             MsgBox(String.Format("You must select a channel before you can{0}add it to faves", vbCrLf), , appname)
@@ -167,6 +171,7 @@ Public Class Form1
                 TreeView1.Nodes.Clear()
                 TreeView1.Refresh()
                 showfaves()
+                key.Close()
                 key1 = Nothing
             End If
         Catch ex As Exception
@@ -191,6 +196,7 @@ Public Class Form1
                 TreeView1.Nodes.Add(values(i)).Tag = key.GetValue(values(i))
                 Application.DoEvents()
             Next
+            key.Close()
         Catch ex As Exception
             MsgBox(String.Format("You must add some channels to the faves{0}before you can view them", vbCrLf), , appname)
         End Try

@@ -66,6 +66,16 @@ Public Class ChannelTests
 
                 main.TreeView1.SelectedNode = main.TreeView1.Nodes(1)
                 Assert.Equal("http://c.test/info", main.AxWindowsMediaPlayer1.URL)
+
+                ' A channel picked during the splash wait is the one that plays.
+                Dim picker As New Timer With {.Interval = 200, .Enabled = True}
+                AddHandler picker.Tick,
+                    Sub()
+                        picker.Stop()
+                        main.TreeView1.SelectedNode = main.TreeView1.Nodes(1).Nodes(0)
+                    End Sub
+                main.TreeView1.SelectedNode = main.TreeView1.Nodes(1).Nodes(1)
+                Assert.Equal("http://a.test/sport", main.AxWindowsMediaPlayer1.URL)
             End Sub)
     End Sub
 
