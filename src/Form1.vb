@@ -2,7 +2,7 @@ Imports Microsoft.Win32
 Public Class Form1
     Public trial As Boolean = True
     Public curver As String = ""
-    Dim ti As Boolean = True
+    Dim splashdone As Boolean = True
     Public wsite As String = If(ConfigurationManager.AppSettings("wsite"), "tvchannels.example")
     Public rebrandsite = wsite
     Public appname As String = "SOLVENO"
@@ -118,13 +118,13 @@ Public Class Form1
         Me.Tag = channelpt
         ' Nodes whose Tag is empty or Nothing are not played. Nothing compares equal to "" here.
         If channelpt <> "" Then
-            ti = False
+            splashdone = False
             Timer1.Start()
             AxWindowsMediaPlayer1.Visible = True
             AxWindowsMediaPlayer1.URL = rebrandsite & "/online/connect.gif"
-            ' Busy-waits until Timer1_Tick sets ti. This lets the connect.gif splash play for the
-            ' Timer1 interval (6000 ms, so 6 s) before the channel URL replaces it.
-            While ti = False
+            ' Busy-waits until Timer1_Tick sets splashdone. This lets the connect.gif splash play
+            ' for the Timer1 interval (6000 ms, so 6 s) before the channel URL replaces it.
+            While splashdone = False
                 Application.DoEvents()
             End While
             ' A channel picked during the wait has already replaced the splash; it is not overwritten.
@@ -273,7 +273,7 @@ Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Stop()
         ' Releases the wait loop in TreeView1_AfterSelect.
-        ti = True
+        splashdone = True
     End Sub
 
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
