@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 Public Class ChannelTests
     ''' <summary>The tree as text: each group, then its channels.</summary>
     Private Shared Function Describe(ByVal tree As TreeView) As String
